@@ -29,16 +29,16 @@ Public Class Form1
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'First create a temporary filename for the source file
-        Dim tmpfilepath As String = Environment.GetEnvironmentVariable("TEMP") + "\"
+        Dim tmpfilepath As String = Environment.GetEnvironmentVariable("TEMP") + IO.Path.DirectorySeparatorChar
         Dim tmpfilename As String
         'Just for sure, delete the temporary file if exists
         If Chk_Box_TempFileName.Checked = True Then
             tmpfilename = "temporal.bas"
         Else
-            ' This keeps the text after the last backslash. For "C:\src\game.bas", InStrRev gives
+            ' This keeps the text after the last directory separator. For "C:\src\game.bas", InStrRev gives
             ' 7, so Mid starts at 8 with length 9; Mid stops at the string's end and returns
-            ' "game.bas". With no backslash it starts at 1 and returns the whole path.
-            tmpfilename = Mid(pathtobas, InStrRev(pathtobas, "\") + 1, Len(pathtobas) - InStrRev(pathtobas, "\") + 1)
+            ' "game.bas". With no separator it starts at 1 and returns the whole path.
+            tmpfilename = Mid(pathtobas, InStrRev(pathtobas, IO.Path.DirectorySeparatorChar) + 1, Len(pathtobas) - InStrRev(pathtobas, IO.Path.DirectorySeparatorChar) + 1)
         End If
         If My.Computer.FileSystem.FileExists(tmpfilepath + tmpfilename) Then
             My.Computer.FileSystem.DeleteFile(tmpfilepath + tmpfilename)
@@ -74,7 +74,7 @@ Public Class Form1
         Shell(cmd1, vbMinimizedFocus)
 
         'Load and run MAME with the built disk image
-        ChDir(Mid(pathtoemu, 1, InStrRev(pathtoemu, "\")))
+        ChDir(Mid(pathtoemu, 1, InStrRev(pathtoemu, IO.Path.DirectorySeparatorChar)))
         Dim cmd2 As String
         cmd2 = """" + pathtoemu + """ coco3 -skip_gameinfo -window -keepaspect -flop1 """ + pathtodsk + """"
         Shell(cmd2, vbNormalFocus)
