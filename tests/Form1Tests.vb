@@ -31,10 +31,11 @@ Public Class Form1Tests
         Return form
     End Function
 
-    'Presses the big button and returns the stand-in's report once it lists the expected text
+    'Presses the big button and returns the stand-in's new report once it lists the expected text
     Private Function Merge(ByVal form As WindowsApplication1.Form1, ByVal expected As String) As String
-        form.Button1.PerformClick()
         Dim log As String = Path.Combine(work, "mame", "mame.log")
+        File.Delete(log)
+        form.Button1.PerformClick()
         Dim report As String = ""
         Dim waited As Integer = 0
         While Not report.Contains(expected) And waited < 30000
@@ -127,13 +128,11 @@ Public Class Form1Tests
         'The empty DSK field uses TEMP's temporal.dsk
         Settings.PathToDsk = ""
         StringAssert.Contains("flop1: " + Path.Combine(work, "temp", "temporal.dsk"), Merge(Start(), "--- GAME.BAS"))
-        File.Delete(Path.Combine(work, "mame", "mame.log"))
 
         '"Use a temporary file name" puts TEMPORAL.BAS into the image
         Dim form As WindowsApplication1.Form1 = Start()
         form.Chk_Box_TempFileName.Checked = True
         StringAssert.Contains("--- TEMPORAL.BAS" + vbLf + "10 PRINT", Merge(form, "--- TEMPORAL.BAS"))
-        File.Delete(Path.Combine(work, "mame", "mame.log"))
 
         'An image that exists is used as it is and keeps its other files
         Dim dsk As String = Path.Combine(work, "other.dsk")
