@@ -28,6 +28,11 @@ Public Class Form1
     ''' with that disk in the first drive.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        'Take the paths as the boxes show them, typed or browsed
+        pathtobas = Txt_Box_Bas.Text
+        pathtoimgtool = Txt_Box_Imgtool.Text
+        pathtoemu = Txt_Box_Emu.Text
+        pathtodsk = Txt_Box_Dsk.Text
         'First create a temporary filename for the source file
         Dim tmpfilepath As String = Environment.GetEnvironmentVariable("TEMP") + IO.Path.DirectorySeparatorChar
         Dim tmpfilename As String
@@ -51,27 +56,27 @@ Public Class Form1
         'Once moved the source file, call to imgtool to save it into the .dsk file
 
         If ((pathtodsk = "") Or (Chk_Box_TempDsk.Checked = True)) Then
-            ' This overwrites the field, so the temporary image path is what gets saved on close
-            ' and shown as the disk next session.
+            ' This overwrites the field for this run only; the DSK box, which is what gets saved on
+            ' close, keeps the user's image.
             pathtodsk = tmpfilepath + "temporal.dsk"
         End If
         'Create the .dsk if it doesnt exists
         If My.Computer.FileSystem.FileExists(pathtodsk) <> True Then
-            ' Shell returns without waiting for the tool, which is why the loop below polls until
-            ' the image file appears.
-            Shell("""" + pathtoimgtool + """ create coco_jvc_rsdos """ + pathtodsk + """", vbMinimizedFocus)
+            ' Shell waits for the tool to end, so an image still missing below means it failed.
+            Shell("""" + pathtoimgtool + """ create coco_jvc_rsdos """ + pathtodsk + """", vbMinimizedFocus, True)
         End If
-        'Wait for the image to be created
-        While My.Computer.FileSystem.FileExists(pathtodsk) <> True
-            'wait
-        End While
+        'Stop if the image could not be created
+        If My.Computer.FileSystem.FileExists(pathtodsk) <> True Then
+            MsgBox("The disk image could not be created: " + pathtodsk)
+            Exit Sub
+        End If
 
         'Now, call imgtool to put the ascii file into the .dsk
         Dim cmd1 As String
         ' The first quoted file is the copy in TEMP; the second is the name it gets inside the
         ' disk image, so both must be the same tmpfilename.
         cmd1 = """" + pathtoimgtool + """ put coco_jvc_rsdos """ + pathtodsk + """ """ + tmpfilepath + tmpfilename + """ """ + tmpfilename + """ --ftype=basic --ascii=ascii"
-        Shell(cmd1, vbMinimizedFocus)
+        Shell(cmd1, vbMinimizedFocus, True)
 
         'Load and run MAME with the built disk image
         ChDir(Mid(pathtoemu, 1, InStrRev(pathtoemu, IO.Path.DirectorySeparatorChar)))
@@ -87,7 +92,7 @@ Public Class Form1
         OpenFileDialog1.DefaultExt = "*.bas"
         OpenFileDialog1.FileName = "*.bas"
         OpenFileDialog1.Filter = "BASIC files|*.bas|All files|*.*"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         'Look for an already existing location and set it as default on to BAS file
         pathtobas = OpenFileDialog1.FileName
         Txt_Box_Bas.Text = pathtobas
@@ -98,7 +103,7 @@ Public Class Form1
         OpenFileDialog1.DefaultExt = "*.exe"
         OpenFileDialog1.FileName = "imgtool.exe"
         OpenFileDialog1.Filter = "Image Tool |imgtool.exe|All Programs|*.exe"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         'Look for an already existing location and set it as default on to MAME location path
         pathtoimgtool = OpenFileDialog1.FileName
         Txt_Box_Imgtool.Text = pathtoimgtool
@@ -109,7 +114,7 @@ Public Class Form1
         OpenFileDialog1.DefaultExt = "*.exe"
         OpenFileDialog1.FileName = "mame64.exe"
         OpenFileDialog1.Filter = "MAME emulator|mame64.exe|MAME emulator|mame.exe|All Programs|*.exe"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         'Look for an already existing location and set it as default on to MAME location path
         pathtoemu = OpenFileDialog1.FileName
         Txt_Box_Emu.Text = pathtoemu
@@ -120,7 +125,7 @@ Public Class Form1
         OpenFileDialog1.DefaultExt = "*.dsk"
         OpenFileDialog1.FileName = "*.dsk"
         OpenFileDialog1.Filter = "Disk Images|*.dsk|All files|*.*"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         'look for an already existing dsk on the route
         pathtodsk = OpenFileDialog1.FileName
         Txt_Box_Dsk.Text = pathtodsk
@@ -128,11 +133,11 @@ Public Class Form1
 
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         'Write the settings file automatically
-        My.Settings.PathToBas = pathtobas
-        My.Settings.PathToImgtool = pathtoimgtool
-        My.Settings.PathToEmu = pathtoemu
-        My.Settings.PathToDsk = pathtodsk
-        ' The checkbox state is saved, not the usetempdsk field read at load.
+        My.Settings.PathToBas = Txt_Box_Bas.Text
+        My.Settings.PathToImgtool = Txt_Box_Imgtool.Text
+        My.Settings.PathToEmu = Txt_Box_Emu.Text
+        My.Settings.PathToDsk = Txt_Box_Dsk.Text
+        ' The boxes and the checkbox are saved as the user left them, not the fields.
         My.Settings.tempdsk = Chk_Box_TempDsk.Checked
         My.Settings.Save()
 

@@ -63,8 +63,9 @@ Public Class Form1Tests
             Assert.AreEqual(Path.Combine(work, "mame", "mame64.exe"), form.Txt_Box_Emu.Text)
             Assert.AreEqual(Path.Combine(work, "game.dsk"), form.Txt_Box_Dsk.Text)
             Assert.IsTrue(form.Chk_Box_TempDsk.Checked)
-            form.pathtobas = Path.Combine(work, "other.bas")
-            form.pathtodsk = ""
+            'Typed, not browsed
+            form.Txt_Box_Bas.Text = Path.Combine(work, "other.bas")
+            form.Txt_Box_Dsk.Text = ""
             form.Chk_Box_TempDsk.Checked = False
             form.Close()
         End Using
@@ -84,6 +85,10 @@ Public Class Form1Tests
             AddHandler timer.Tick, Sub()
                                        For Each dialog As Form In Application.OpenForms
                                            If dialog IsNot form AndAlso dialog.AcceptButton IsNot Nothing Then
+                                               If chosen Is Nothing Then
+                                                   dialog.CancelButton.PerformClick()
+                                                   Exit For
+                                               End If
                                                FileNameBox(dialog).Text = chosen
                                                dialog.AcceptButton.PerformClick()
                                                Exit For
@@ -100,6 +105,10 @@ Public Class Form1Tests
                 pair.Item2.Text = ""
                 pair.Item1.PerformClick()
                 Assert.AreEqual(chosen, pair.Item2.Text)
+                'Cancel keeps the path
+                chosen = Nothing
+                pair.Item1.PerformClick()
+                Assert.AreEqual(pair.Item3, pair.Item2.Text)
             Next
             timer.Dispose()
         End Using
@@ -139,9 +148,33 @@ Public Class Form1Tests
         File.WriteAllText(Path.Combine(work, "other.bas"), "10 REM OTHER" + vbCrLf)
         Imgtool("create", "coco_jvc_rsdos", dsk)
         Imgtool("put", "coco_jvc_rsdos", dsk, Path.Combine(work, "other.bas"), "OTHER.BAS", "--ftype=basic", "--ascii=ascii")
-        Settings.PathToDsk = dsk
-        Dim report As String = Merge(Start(), "--- GAME.BAS")
+        'typed into the DSK box
+        form = Start()
+        form.Txt_Box_Dsk.Text = dsk
+        Dim report As String = Merge(form, "--- GAME.BAS")
         StringAssert.Contains("flop1: " + dsk, report)
         StringAssert.Contains("--- OTHER.BAS" + vbLf + "10 REM OTHER", report)
+    End Sub
+
+    <Test> Public Sub MergeStopsWithAMessageWhenTheImageCannotBeCreated()
+        'imgtool can't create an image in a folder that doesn't exist
+        Settings.PathToDsk = Path.Combine(work, "nofolder", "game.dsk")
+        Using form As WindowsApplication1.Form1 = Start()
+            Dim message As Form = Nothing
+            Using timer As New Timer With {.Interval = 200}
+                AddHandler timer.Tick, Sub()
+                                           For Each shown As Form In Application.OpenForms
+                                               If shown IsNot form Then
+                                                   message = shown
+                                                   shown.Close()
+                                                   Exit For
+                                               End If
+                                           Next
+                                       End Sub
+                timer.Start()
+                form.Button1.PerformClick()
+            End Using
+            Assert.IsNotNull(message)
+        End Using
     End Sub
 End Class
