@@ -87,10 +87,10 @@ Public Class Form1Tests
                                            If dialog IsNot form AndAlso dialog.AcceptButton IsNot Nothing Then
                                                If chosen Is Nothing Then
                                                    dialog.CancelButton.PerformClick()
-                                                   Exit For
+                                               Else
+                                                   FileNameBox(dialog).Text = chosen
+                                                   dialog.AcceptButton.PerformClick()
                                                End If
-                                               FileNameBox(dialog).Text = chosen
-                                               dialog.AcceptButton.PerformClick()
                                                Exit For
                                            End If
                                        Next
